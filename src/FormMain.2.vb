@@ -1,0 +1,248 @@
+Imports System.Drawing.Printing
+
+Partial Public Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Private Function Calculate() As Boolean
+        ' Every early exit and any caught exception return False. Only a full pass returns True.
+        Calculate = False
+        Try
+            ' Usage and authorization are rechecked once more than 11 hours have passed since the
+            ' time stored in the button's Tag. The Tag is refreshed only while days remain, so
+            ' after that every calculation rechecks.
+            If DateDiff(DateInterval.Hour, btnCalculate.Tag, Now) > 11 Then
+                CheckUsageLeft()
+                Authorize()
+                If ProdStatus.StatusInfo.DaysLeft > 0 Then
+                    btnCalculate.Tag = Now
+                End If
+            End If
+            'Validate Start and End Price Data
+            If Trim(txtStartPrice.Text) = "" And Trim(txtEndPrice.Text) = "" Then
+                'There is nothing to calculate
+                'Check for existing ticker
+                If TickerSymbolTextBox.Enabled Then
+                    'There is no ticker started to calculate anything for
+                    MessageBox.Show("Nothing to Calculate", "No Tickers to Calculate", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Else
+                    If MessageBox.Show("Would you like start a new ticker now?", _
+                                  "You have not started a ticker", MessageBoxButtons.YesNo, _
+                                  MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                        NewTicker()
+                    End If
+                End If
+                Exit Function
+            End If
+            If Not IsNumeric(txtStartPrice.Text) Or Not IsNumeric(txtEndPrice.Text) Then
+                MessageBox.Show("Please enter a start price and an end price.",
+                                "Check the Start and End Prices", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Function
+            End If
+
+            StartPrice = Num(txtStartPrice.Text)
+            EndPrice = Num(txtEndPrice.Text)
+            ' The leg is always positive. Equal start and end prices take the down-trend branch.
+            UpLeg = Math.Abs(StartPrice - EndPrice)
+
+            With curTicker
+                .StartPrice = StartPrice
+                .EndPrice = EndPrice
+                ' A percentage of 0 means unset and falls back to the 50% label's Tag, so 0 can
+                ' never be kept as a choice.
+                If .RetracementPercentage = 0 Then .RetracementPercentage = lbl50.Tag
+                If .ProjectionPercentage = 0 Then .ProjectionPercentage = lblProj50.Tag
+            End With
+
+            'Calculate Retracements
+            If EndPrice > StartPrice Then
+                'Trend direction determined as uptrend
+                'Direction not set, set it now
+                If IsDBNull(TickersBindingSource.Current("directionup")) Then
+                    If Not rdioDirectionUp.Checked And Not rdioDirectionDown.Checked Then
+                        'No direction selected, default to Leg direction
+                        TickersBindingSource.Current("directionup") = True
+                        rdioDirectionUp.Checked = True
+                    End If
+                End If
+                ' The radio button always overwrites the stored direction. The leg direction is
+                ' used only when neither the record nor the radios have one.
+                TickersBindingSource.Current("directionup") = rdioDirectionUp.Checked
+                ' An empty actual price becomes 0, which forces the retracement to be recomputed
+                ' from the stored percentage.
+                If txtActual.Text = "" Then txtActual.Text = 0
+
+                ' In an up leg the actual price counts as a user entry only when its Tag is
+                ' "Modified" and it is not 0. Otherwise it is rebuilt from the stored percentage.
+                If txtActual.Tag = "Modified" And txtActual.Text <> "0" Then
+                    Retracement = Num(txtActual.Text)
+                    ' A typed price becomes the stored percentage, e.g. start 100, end 150, actual
+                    ' 130 gives (150 - 130) / 50 = 0.4.
+                    curTicker.RetracementPercentage = Math.Round(((EndPrice - Retracement) / UpLeg), 3)
+                Else
+                    'txtActual be 0 or another Retracement was Clicked
+                    Retracement = Num(EndPrice - UpLeg * curTicker.RetracementPercentage)
+                    ' The computed price is written back so the field shows the retracement for
+                    ' the current percentage.
+                    txtActual.Text = Retracement
+                End If
+                lbl236.Text = Num(EndPrice - UpLeg * lbl236.Tag)
+                lbl382.Text = Num(EndPrice - UpLeg * lbl382.Tag)
+                lbl50.Text = Num(EndPrice - UpLeg * lbl50.Tag)
+                lbl618.Text = Num(EndPrice - UpLeg * lbl618.Tag)
+                lbl786.Text = Num(EndPrice - UpLeg * lbl786.Tag)
+                lblReversalPoint.Text = "Possible trend reversal below >"
+                ' This runs for every up leg, but the projections follow the stored direction set
+                ' from the radio buttons, which may point the other way.
+                CalculateUptrendProjections()
+            Else
+                'Trend direction determined as down trend
+                'Direction not set, set it now
+                If IsDBNull(TickersBindingSource.Current("directionup")) Then
+                    If Not rdioDirectionUp.Checked And Not rdioDirectionDown.Checked Then
+                        'No direction selected, default to Leg direction
+                        TickersBindingSource.Current("directionup") = False
+                        rdioDirectionDown.Checked = True
+                    End If
+                End If
+                TickersBindingSource.Current("directionup") = rdioDirectionUp.Checked
+                If txtActual.Text = "" Then txtActual.Text = 0
+                ' A negative actual price is also reset to 0 and recomputed.
+                If txtActual.Text < 0 Then txtActual.Text = 0
+                ' In a down leg the actual price counts as a user entry only when it matches none
+                ' of the level labels and is not 0. The labels still hold the previous run's
+                ' values here, so this test must stay before they are recomputed below.
+                If txtActual.Text <> lbl236.Text And txtActual.Text <> lbl382.Text And txtActual.Text <> lbl50.Text And txtActual.Text <> lbl618.Text And txtActual.Text <> lbl786.Text And txtActual.Text <> "0" Then
+                    Retracement = Num(txtActual.Text)
+                    ' e.g. start 150, end 100, actual 120 gives (120 - 100) / 50 = 0.4. Rounding
+                    ' to 3 places means a typed price highlights a level only when the ratio
+                    ' matches that label's Tag exactly.
+                    curTicker.RetracementPercentage = Math.Round(((Retracement - EndPrice) / UpLeg), 3)
+                Else
+                    Retracement = Num(EndPrice + UpLeg * curTicker.RetracementPercentage)
+                    txtActual.Text = Retracement
+                End If
+                lbl236.Text = Num(EndPrice + UpLeg * lbl236.Tag)
+                lbl382.Text = Num(EndPrice + UpLeg * lbl382.Tag)
+                lbl50.Text = Num(EndPrice + UpLeg * lbl50.Tag)
+                lbl618.Text = Num(EndPrice + UpLeg * lbl618.Tag)
+                lbl786.Text = Num(EndPrice + UpLeg * lbl786.Tag)
+                lblReversalPoint.Text = "Possible trend reversal above >"
+                CalculateDowntrendProjections()
+            End If
+
+            'Cleanup Projections
+            lblProj236.Text = IIf(lblProj236.Text < 0, 0, lblProj236.Text)
+            ' Any projection below zero is shown as 0, since a downward projection from a low
+            ' retracement can pass zero.
+            lblProj382.Text = IIf(lblProj382.Text < 0, 0, lblProj382.Text)
+            lblProj50.Text = IIf(lblProj50.Text < 0, 0, lblProj50.Text)
+            lblProj618.Text = IIf(lblProj618.Text < 0, 0, lblProj618.Text)
+            lblProj786.Text = IIf(lblProj786.Text < 0, 0, lblProj786.Text)
+            lblProj100.Text = IIf(lblProj100.Text < 0, 0, lblProj100.Text)
+            lblProj1236.Text = IIf(lblProj1236.Text < 0, 0, lblProj1236.Text)
+            lblProj1382.Text = IIf(lblProj1382.Text < 0, 0, lblProj1382.Text)
+            lblProj150.Text = IIf(lblProj150.Text < 0, 0, lblProj150.Text)
+            lblProj1618.Text = IIf(lblProj1618.Text < 0, 0, lblProj1618.Text)
+            lblProj1786.Text = IIf(lblProj1786.Text < 0, 0, lblProj1786.Text)
+            lblProj200.Text = IIf(lblProj200.Text < 0, 0, lblProj200.Text)
+
+            'Highlight selected Retracement
+            If Not IsNothing(PrevRetLabel) Then
+                ' The previous highlight is cleared first. If the percentage matches no Tag, no
+                ' retracement stays highlighted.
+                PrevRetLabel.BorderStyle = BorderStyle.Fixed3D
+                PrevRetLabel.BackColor = Color.WhiteSmoke
+            End If
+            Select Case curTicker.RetracementPercentage
+                Case lbl236.Tag
+                    HiliteRetracement(lbl236)
+                Case lbl382.Tag
+                    HiliteRetracement(lbl382)
+                Case lbl50.Tag
+                    HiliteRetracement(lbl50)
+                Case lbl618.Tag
+                    HiliteRetracement(lbl618)
+                Case lbl786.Tag
+                    HiliteRetracement(lbl786)
+            End Select
+            'Highlight Selected Projection
+            Select Case curTicker.ProjectionPercentage
+                Case lblProj236.Tag
+                    HiliteProjection(lblProj236)
+                Case lblProj382.Tag
+                    HiliteProjection(lblProj382)
+                Case lblProj50.Tag
+                    HiliteProjection(lblProj50)
+                Case lblProj618.Tag
+                    HiliteProjection(lblProj618)
+                Case lblProj786.Tag
+                    HiliteProjection(lblProj786)
+                Case lblProj100.Tag
+                    HiliteProjection(lblProj100)
+                Case lblProj1236.Tag
+                    HiliteProjection(lblProj1236)
+                Case lblProj1382.Tag
+                    HiliteProjection(lblProj1382)
+                Case lblProj150.Tag
+                    HiliteProjection(lblProj150)
+                Case lblProj1618.Tag
+                    HiliteProjection(lblProj1618)
+                Case lblProj1786.Tag
+                    HiliteProjection(lblProj1786)
+                Case lblProj200.Tag
+                    HiliteProjection(lblProj200)
+            End Select
+            Calculate = True
+
+        Catch ex As Exception
+            ReportError("FormMain Calculate line: " & Erl() & " ", ex)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Projections are measured from Retracement, not from EndPrice, so Retracement must be set
+    ''' before this is called. e.g. a leg of 50, a retracement of 130 and a Tag of 0.5 give 130 + 25
+    ''' = 155.
+    ''' </summary>
+    Private Sub CalculateUptrendProjections()
+        Try
+            'Calculate Projections
+            If TickersBindingSource.Current("DirectionUp") Then
+                'Trend direction determined as uptrend
+                Projection = Num(UpLeg * curTicker.ProjectionPercentage + Retracement)
+                lblProj236.Text = Num(UpLeg * lblProj236.Tag + Retracement)
+                lblProj382.Text = Num(UpLeg * lblProj382.Tag + Retracement)
+                lblProj50.Text = Num(UpLeg * lblProj50.Tag + Retracement)
+                lblProj618.Text = Num(UpLeg * lblProj618.Tag + Retracement)
+                lblProj786.Text = Num(UpLeg * lblProj786.Tag + Retracement)
+                lblProj100.Text = Num(UpLeg * lblProj100.Tag + Retracement)
+                lblProj1236.Text = Num(UpLeg * lblProj1236.Tag + Retracement)
+                lblProj1382.Text = Num(UpLeg * lblProj1382.Tag + Retracement)
+                lblProj150.Text = Num(UpLeg * lblProj150.Tag + Retracement)
+                lblProj1618.Text = Num(UpLeg * lblProj1618.Tag + Retracement)
+                lblProj1786.Text = Num(UpLeg * lblProj1786.Tag + Retracement)
+                lblProj200.Text = Num(UpLeg * lblProj200.Tag + Retracement)
+            Else
+                'Trend direction determined as down trend
+                Projection = Num(Retracement - UpLeg * curTicker.ProjectionPercentage)
+                ' With the direction down, the same inputs give 130 - 25 = 105.
+                lblProj236.Text = Num(Retracement - UpLeg * lblProj236.Tag)
+                lblProj382.Text = Num(Retracement - UpLeg * lblProj382.Tag)
+                lblProj50.Text = Num(Retracement - UpLeg * lblProj50.Tag)
+                lblProj618.Text = Num(Retracement - UpLeg * lblProj618.Tag)
+                lblProj786.Text = Num(Retracement - UpLeg * lblProj786.Tag)
+                lblProj100.Text = Num(Retracement - UpLeg * lblProj100.Tag)
+                lblProj1236.Text = Num(Retracement - UpLeg * lblProj1236.Tag)
+                lblProj1382.Text = Num(Retracement - UpLeg * lblProj1382.Tag)
+                lblProj150.Text = Num(Retracement - UpLeg * lblProj150.Tag)
+                lblProj1618.Text = Num(Retracement - UpLeg * lblProj1618.Tag)
+                lblProj1786.Text = Num(Retracement - UpLeg * lblProj1786.Tag)
+                lblProj200.Text = Num(Retracement - UpLeg * lblProj200.Tag)
+            End If
+
+        Catch ex As Exception
+            ReportError("FormMain CalculateUptrendProjections line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,390 @@
+Imports NPlot
+
+Partial Public Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Private Sub CalculateDowntrendProjections()
+        Try
+            ' The direction flag of the current ticker row picks the sign. Up adds each level to
+            ' Retracement and down subtracts it. Each label's Tag is the multiplier for its level,
+            ' e.g. Retracement 80, UpLeg 20, Tag 1.5 gives 110 up and 50 down.
+            If TickersBindingSource.Current("DirectionUp") Then 'going up
+                ' ProjectionPercentage is zero right after btnCalculate, so Projection equals
+                ' Retracement until a projection label is clicked.
+                Projection = Num(UpLeg * curTicker.ProjectionPercentage + Retracement)
+                ' Only Projection is floored at zero here; the label prices below are written as
+                ' computed.
+                If Projection < 0 Then Projection = 0
+                lblProj236.Text = Num(Retracement + UpLeg * lblProj236.Tag)
+                lblProj382.Text = Num(Retracement + UpLeg * lblProj382.Tag)
+                lblProj50.Text = Num(Retracement + UpLeg * lblProj50.Tag)
+                lblProj618.Text = Num(Retracement + UpLeg * lblProj618.Tag)
+                lblProj786.Text = Num(Retracement + UpLeg * lblProj786.Tag)
+                lblProj100.Text = Num(Retracement + UpLeg * lblProj100.Tag)
+                lblProj1236.Text = Num(Retracement + UpLeg * lblProj1236.Tag)
+                lblProj1382.Text = Num(Retracement + UpLeg * lblProj1382.Tag)
+                lblProj150.Text = Num(Retracement + UpLeg * lblProj150.Tag)
+                lblProj1618.Text = Num(Retracement + UpLeg * lblProj1618.Tag)
+                lblProj1786.Text = Num(Retracement + UpLeg * lblProj1786.Tag)
+                lblProj200.Text = Num(Retracement + UpLeg * lblProj200.Tag)
+            Else
+                Projection = Num(Retracement - UpLeg * curTicker.ProjectionPercentage)
+                If Projection < 0 Then Projection = 0
+                lblProj236.Text = Num(Retracement - UpLeg * lblProj236.Tag)
+                lblProj382.Text = Num(Retracement - UpLeg * lblProj382.Tag)
+                lblProj50.Text = Num(Retracement - UpLeg * lblProj50.Tag)
+                lblProj618.Text = Num(Retracement - UpLeg * lblProj618.Tag)
+                lblProj786.Text = Num(Retracement - UpLeg * lblProj786.Tag)
+                lblProj100.Text = Num(Retracement - UpLeg * lblProj100.Tag)
+                lblProj1236.Text = Num(Retracement - UpLeg * lblProj1236.Tag)
+                lblProj1382.Text = Num(Retracement - UpLeg * lblProj1382.Tag)
+                lblProj150.Text = Num(Retracement - UpLeg * lblProj150.Tag)
+                lblProj1618.Text = Num(Retracement - UpLeg * lblProj1618.Tag)
+                lblProj1786.Text = Num(Retracement - UpLeg * lblProj1786.Tag)
+                lblProj200.Text = Num(Retracement - UpLeg * lblProj200.Tag)
+            End If
+        Catch ex As Exception
+            ReportError("FormMain CalculateDowntrendProjections line: " & Erl() & " ", ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Clears the surface so lines from the last calculation do not pile up. SetChart2 adds to the
+    ''' surface without clearing, so it must run after this method.
+    ''' </summary>
+    Private Sub SetChart1()
+        Try
+            Surface.Clear()
+            ' X positions 1-2 hold the leg, 2-4 the retracement and 4-5 the projection. Shared end
+            ' points join the segments into one path.
+            ln1.DataSource = New Double() {curTicker.StartPrice, curTicker.EndPrice}
+            ln1.AbscissaData = New Double() {1, 2}
+            ln1.Pen.Width = 3
+            ln2.DataSource = New Double() {curTicker.EndPrice, Retracement}
+            ln2.AbscissaData = New Double() {2, 4}
+            ' All segments take the leg's width so the path draws evenly.
+            ln2.Pen.Width = ln1.Pen.Width
+            ln2.Pen.DashStyle = Drawing2D.DashStyle.Dash
+            ' A rising leg is green and its retracement red. An equal or falling leg takes the
+            ' other colours.
+            If curTicker.StartPrice < curTicker.EndPrice Then
+                ln1.Color = Color.LightGreen
+                Surface.Add(ln1)
+                Surface.XAxis1.HideTickText = True
+                ln2.Color = Color.Red
+                Surface.Add(ln2)
+            Else
+                ln1.Color = Color.Red
+                Surface.Add(ln1)
+                Surface.XAxis1.HideTickText = True
+                ln2.Color = Color.LightGreen
+                Surface.Add(ln2)
+            End If
+        Catch ex As Exception
+            ReportError("FormMain SetChart1 line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub SetChart2()
+        Dim projectedValue As Double
+        Try
+            ln3.DataSource = New Double() {Retracement, Projection}
+            ln3.AbscissaData = New Double() {4, 5}
+            ln3.Pen.Width = 3
+            ln3.Pen.Width = ln1.Pen.Width
+            ln3.Pen.DashStyle = Drawing2D.DashStyle.Dash
+            ' Green when the projection rises from the retracement. An equal price falls to red.
+            If Retracement < Projection Then
+                ln3.Color = Color.LightGreen
+                Surface.Add(ln3)
+                projectedValue = Projection
+            Else
+                ln3.Color = Color.Red
+                Surface.Add(ln3)
+                projectedValue = Projection
+            End If
+            Surface.YAxis2 = New NPlot.Axis
+            ' The right axis takes the left axis so both sides show the same price scale.
+            Surface.YAxis2 = Surface.YAxis1
+            ' Redraws once, after all three lines are on the surface.
+            Surface.Refresh()
+        Catch ex As Exception
+            ReportError("FormMain SetChart2 line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+#Region "Events"
+
+    ''' <summary>
+    ''' Handles both price boxes. Selecting all text on focus lets a typed price replace the old
+    ''' one.
+    ''' </summary>
+    Private Sub txtStartPrice_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEndPrice.GotFocus, txtStartPrice.GotFocus
+        sender.SelectionStart = 0
+        sender.SelectionLength = sender.TextLength
+    End Sub
+
+    Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
+        ' Both picked levels are zeroed so Calculate does not reuse levels clicked for the
+        ' previous prices.
+        txtActual.Text = "" 'clear the actual retracement
+        curTicker.RetracementPercentage = 0 'reset the retracement percentage 
+        curTicker.ProjectionPercentage = 0
+        ' The chart is redrawn only when Calculate reports success.
+        If Calculate() Then
+            SetChart1()
+            SetChart2()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shared by the five retracement labels; Tag holds each label's percentage.
+    ''' </summary>
+    Private Sub lbl236_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl786.MouseDown, lbl618.MouseDown, lbl50.MouseDown, lbl382.MouseDown, lbl236.MouseDown
+        Try
+            ' Labels are blank until a calculation fills them. This check also keeps
+            ' Clipboard.SetText from getting an empty string, which it rejects.
+            If sender.text = "" Then Exit Sub
+            If e.Button = System.Windows.Forms.MouseButtons.Right Then
+                If SysSettingsBindingSource.Current("MouseCopy") Then
+                    ' Red text marks the label whose price was copied.
+                    sender.forecolor = Color.Red
+                    Clipboard.Clear()
+                    Clipboard.SetText(sender.text)
+                End If
+            Else
+                ' A left click makes this label's level the retracement and recalculates from it.
+                curTicker.RetracementPercentage = sender.Tag 'save where the user clicked the mouse
+                txtActual.Text = sender.text 'show what the retracement user picked.
+                If Calculate() Then
+                    SetChart1()
+                    SetChart2()
+                End If
+            End If
+        Catch ex As Exception
+            ReportError("FormMain lbl236_MouseDown line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub lbl50_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl50.TextChanged
+        ' lblTarget always shows whatever lbl50 shows.
+        lblTarget.Text = sender.text
+    End Sub
+
+    Private Sub HiliteRetracement(ByVal labelBox As Label)
+        Try
+            labelBox.BorderStyle = BorderStyle.FixedSingle
+            labelBox.BackColor = Color.Lavender
+            ' PrevRetLabel keeps the label that was last highlighted.
+            PrevRetLabel = labelBox
+        Catch ex As Exception
+            ReportError("FormMain HiliteRetracement line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Only one projection label stays highlighted. The previous one returns to the plain look
+    ''' first and is Nothing on the first call.
+    ''' </summary>
+    Private Sub HiliteProjection(ByVal labelBox As Label)
+        Try
+            If Not IsNothing(PrevProjLabel) Then
+                PrevProjLabel.BorderStyle = BorderStyle.Fixed3D
+                PrevProjLabel.BackColor = Color.WhiteSmoke
+            End If
+            lblProjectedTarget.Text = labelBox.Text
+            labelBox.BorderStyle = BorderStyle.FixedSingle
+            labelBox.BackColor = Color.SeaShell
+            PrevProjLabel = labelBox
+        Catch ex As Exception
+            ReportError("FormMain HiliteProjection line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub lblProj236_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblProj200.BackColorChanged, lblProj100.BackColorChanged, lblProj1786.BackColorChanged, lblProj786.BackColorChanged, lblProj1618.BackColorChanged, lblProj618.BackColorChanged, lblProj150.BackColorChanged, lblProj50.BackColorChanged, lblProj1382.BackColorChanged, lblProj1236.BackColorChanged, lblProj382.BackColorChanged, lblProj236.BackColorChanged
+
+        Dim labname As String
+        Try
+            labname = sender.name
+            Select Case labname
+                Case "lblProj236"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj236.BackColor = Color.White
+                    Else
+                        LabelProj236.BackColor = Color.Transparent
+                    End If
+                Case "lblProj382"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj382.BackColor = Color.White
+                    Else
+                        LabelProj382.BackColor = Color.Transparent
+                    End If
+                Case "lblProj50"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj50.BackColor = Color.White
+                    Else
+                        LabelProj50.BackColor = Color.Transparent
+                    End If
+                Case "lblProj618"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj618.BackColor = Color.White
+                    Else
+                        LabelProj618.BackColor = Color.Transparent
+                    End If
+                Case "lblProj786"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj786.BackColor = Color.White
+                    Else
+                        LabelProj786.BackColor = Color.Transparent
+                    End If
+                Case "lblProj100"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj100.BackColor = Color.White
+                    Else
+                        LabelProj100.BackColor = Color.Transparent
+                    End If
+                Case "lblProj1236"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj1236.BackColor = Color.White
+                    Else
+                        LabelProj1236.BackColor = Color.Transparent
+                    End If
+                Case "lblProj1382"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj1382.BackColor = Color.White
+                    Else
+                        LabelProj1382.BackColor = Color.Transparent
+                    End If
+                Case "lblProj150"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj150.BackColor = Color.White
+                    Else
+                        LabelProj150.BackColor = Color.Transparent
+                    End If
+                Case "lblProj1618"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj1618.BackColor = Color.White
+                    Else
+                        LabelProj1618.BackColor = Color.Transparent
+                    End If
+
+                Case "lblProj1786"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj1786.BackColor = Color.White
+                    Else
+                        LabelProj1786.BackColor = Color.Transparent
+                    End If
+
+                Case "lblProj200"
+                    If Color.White = Color.MistyRose Then
+                        LabelProj200.BackColor = Color.White
+                    Else
+                        LabelProj200.BackColor = Color.Transparent
+                    End If
+
+            End Select
+        Catch ex As Exception
+            ReportError("lblProj100 BackColorChanged line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same right- and left-click rules as the retracement labels, but a left click sets the
+    ''' projection level and leaves txtActual alone.
+    ''' </summary>
+    Private Sub lblProj236_mousedown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblProj200.MouseDown, lblProj100.MouseDown, lblProj1786.MouseDown, lblProj786.MouseDown, lblProj1618.MouseDown, lblProj618.MouseDown, lblProj150.MouseDown, lblProj50.MouseDown, lblProj1382.MouseDown, lblProj1236.MouseDown, lblProj382.MouseDown, lblProj236.MouseDown
+        Try
+            If sender.text = "" Then Exit Sub
+            If e.Button = System.Windows.Forms.MouseButtons.Right Then
+                If SysSettingsBindingSource.Current("MouseCopy") Then
+                    sender.forecolor = Color.Red
+                    Clipboard.Clear()
+                    Clipboard.SetText(sender.text)
+                End If
+            Else
+                curTicker.ProjectionPercentage = sender.Tag 'save where the user clicked the mouse
+                If Calculate() Then
+                    SetChart1()
+                    SetChart2()
+                End If
+            End If
+        Catch ex As Exception
+            ReportError("FormMain lblProj236_Mousedown line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+#End Region
+
+    Private Sub FormMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Try
+            ' Runs only while the installation folder still exists. The uninstaller is used when
+            ' present, otherwise the folder and all its contents are deleted.
+            If IO.Directory.Exists(InstallationFile) Then
+                MsgBox("The Initial Installation Files are no longer" & vbCrLf & _
+                       "needed and may now be removed. Please Press" & vbCrLf & _
+                       "'Yes' when prompted next..", MsgBoxStyle.Information, "Initial Installation Files")
+                ' If anything in this cleanup throws, the catch skips the disconnect message and
+                ' SaveSettings below.
+                If IO.File.Exists(InstallationFile & "\unins000.exe") Then
+                    CallProcess(InstallationFile & "\unins000.exe")
+                Else
+                    IO.Directory.Delete(InstallationFile, True)
+                End If
+                MessageBox.Show("To restart the Fibonacci Market Timer:" & vbCrLf & _
+                "Click on your Windows Start Menu then select:" & vbCrLf & _
+               "All Programs - Belvirio Software - Fibonacci Market Timer." & vbCrLf & _
+               "A shortcut should also be available" & vbCrLf & _
+               "on your windows desktop.", _
+               "Fibonacci Market Timer was successfully installed", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            ' Tells the window held in SFBWinh that this program is disconnecting, using the
+            ' message id registered at load. SendMessage waits until that window handles it.
+            SendMessage(SFBWinh, aMessage.SFBDisconnect, IntPtr.Zero, 0)
+            SaveSettings()
+        Catch ex As Exception
+            ReportError("FormMain FormClosed line: " & Erl() & " ", ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Order matters: both settings tables are filled before the empty check, settings are created
+    ''' before they are loaded, and tickers load last.
+    ''' </summary>
+    Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Me.SysSetupTableAdapter.Fill(Me.FibCEDataSet.SysSetup)
+            Me.SysSettingsTableAdapter.Fill(Me.FibCEDataSet.SysSettings)
+            dateFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+
+            ' RegisterWindowMessage returns the same id for the same string in every process, so
+            ' another program registering these names receives matching ids.
+            aMessage.SFBConnect = RegisterWindowMessage("WM_SFBConnect")
+            aMessage.SFBBegin = RegisterWindowMessage("WM_SFBTransmissionBegin")
+            aMessage.SFBDisconnect = RegisterWindowMessage("WM_SFBDisconnect")
+            aMessage.SFBEnd = RegisterWindowMessage("WM_SFBTransmissionEnd")
+            aMessage.SFBHigh = RegisterWindowMessage("WM_SFBHigh")
+            aMessage.SFBLow = RegisterWindowMessage("WM_SFBLow")
+            aMessage.MktHigh = RegisterWindowMessage("WM_MktHigh")
+            aMessage.MktLow = RegisterWindowMessage("WM_MktLow")
+            aMessage.SFBMsg = RegisterWindowMessage("WM_SFBMsg")
+
+            CheckSystem()
+            setRegionals()
+            ' The empty check depends on the settings fill above. With no saved row, defaults are
+            ' created before LoadSettings reads them.
+            If SysSettingsBindingSource.Count = 0 Then CreateSettings()
+            LoadSettings() 'load the system settings
+            Me.TickersTableAdapter.Fill(Me.FibCEDataSet.Tickers)
+            ' btnCalculate.Tag holds the time the form loaded.
+            btnCalculate.Tag = Now
+            ' With no ticker rows there is nothing to modify.
+            If IsNothing(TickersBindingSource.Current) Then BindingNavigatorModify.Enabled = False
+        Catch ex As Exception
+            ' Any load failure sets DaysLeft to zero before the error is reported.
+            ProdStatus.StatusInfo.DaysLeft = 0
+            ReportError("formMain Load line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+End Class

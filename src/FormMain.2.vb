@@ -245,4 +245,252 @@ Partial Public Class FormMain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' With no usage days left the user is told so and About opens, where the days can be
+    ''' recharged or refreshed.
+    ''' </summary>
+    Private Sub Authorize()
+        Try
+            If ProdStatus.StatusInfo.DaysLeft <= 0 Then
+                MessageBox.Show("Your usage days have run out." & vbCrLf & _
+                                "Please recharge or refresh them in About.", "Usage Days", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                About.Show()
+            End If
+        Catch ex As Exception
+            ReportError("FormMain Authorize line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The level labels' Tags are written with a decimal point. Numbers are read and written
+    ''' the same way whatever the regional setting, while dates keep the user's format.
+    ''' </summary>
+    Private Sub setRegionals()
+        Try
+            Dim aCulture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture.Clone
+            aCulture.NumberFormat = System.Globalization.CultureInfo.InvariantCulture.NumberFormat
+            Threading.Thread.CurrentThread.CurrentCulture = aCulture
+        Catch ex As Exception
+            ReportError("FormMain setRegionals line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+#Region "Tickers"
+
+    Private Sub NewTicker()
+        Try
+            TickersBindingSource.AddNew()
+            ClearLevels()
+            OpenTicker(True)
+            TickerSymbolTextBox.Focus()
+        Catch ex As Exception
+            ReportError("FormMain NewTicker line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the symbol and price fields for an edit, with Cancel and Save, and holds the
+    ''' navigator and ComboBox1 until the edit ends; or closes them again.
+    ''' </summary>
+    Private Sub OpenTicker(ByVal Editing As Boolean)
+        TickerSymbolTextBox.Enabled = Editing
+        txtStartPrice.Enabled = Editing
+        txtEndPrice.Enabled = Editing
+        ToolStrip1.Enabled = Editing
+        TickersBindingNavigator.Enabled = Not Editing
+        ComboBox1.Enabled = Not Editing
+        If Not Editing Then TSBDeleteItem.Enabled = False
+        BindingNavigatorModify.Enabled = Not IsNothing(TickersBindingSource.Current)
+    End Sub
+
+    ''' <summary>
+    ''' Clears the last ticker's levels, results and chart. The level labels are the ones with a
+    ''' Tag.
+    ''' </summary>
+    Private Sub ClearLevels()
+        For Each aLabel As Control In GroupBox4.Controls
+            If Not IsNothing(aLabel.Tag) Then aLabel.Text = ""
+        Next
+        For Each aLabel As Control In GroupBox5.Controls
+            If Not IsNothing(aLabel.Tag) Then aLabel.Text = ""
+        Next
+        txtActual.Text = ""
+        lblProjectedTarget.Text = ""
+        Panel2.Visible = False
+        Surface.Clear()
+        Surface.Refresh()
+    End Sub
+
+    Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
+        NewTicker()
+    End Sub
+
+    Private Sub BindingNavigatorModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorModify.Click
+        OpenTicker(True)
+        TSBDeleteItem.Enabled = True
+    End Sub
+
+    Private Sub TSBDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBDeleteItem.Click
+        Try
+            TickersBindingSource.RemoveCurrent()
+            TickersTableAdapter.Update(FibCEDataSet.Tickers)
+            ClearLevels()
+            OpenTicker(False)
+        Catch ex As Exception
+            ReportError("FormMain TSBDeleteItem_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub BindingNavigatorCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorCancel.Click
+        Try
+            TickersBindingSource.CancelEdit()
+            OpenTicker(False)
+        Catch ex As Exception
+            ReportError("FormMain BindingNavigatorCancel_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the ticker with its picked levels and direction. The table is filled again so a
+    ''' new ticker gets the ID the database gave it, and the saved ticker stays current.
+    ''' </summary>
+    Private Sub TSBSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBSave.Click
+        Dim Position As Integer
+        Try
+            Validate()
+            TickersBindingSource.Current("RetracementPercentage") = curTicker.RetracementPercentage
+            TickersBindingSource.Current("ProjectionPercentage") = curTicker.ProjectionPercentage
+            TickersBindingSource.Current("DirectionUp") = rdioDirectionUp.Checked
+            TickersBindingSource.EndEdit()
+            Position = TickersBindingSource.Position
+            TickersTableAdapter.Update(FibCEDataSet.Tickers)
+            TickersTableAdapter.Fill(FibCEDataSet.Tickers)
+            TickersBindingSource.Position = Position
+            OpenTicker(False)
+        Catch ex As Exception
+            ReportError("FormMain TSBSave_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The current ticker's notes in a plain window; closing it keeps the text and saves the
+    ''' ticker.
+    ''' </summary>
+    Private Sub NotesMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotesMenuItem.Click
+        Dim NotesForm As New Form
+        Try
+            If IsNothing(TickersBindingSource.Current) Then Exit Sub
+            NotesForm.Text = "Notes - " & TickersBindingSource.Current("TickerSymbol").ToString
+            NotesForm.StartPosition = FormStartPosition.CenterParent
+            Myrtb.Dock = DockStyle.Fill
+            Myrtb.Text = TickersBindingSource.Current("Notes").ToString
+            NotesForm.Controls.Add(Myrtb)
+            NotesForm.ShowDialog(Me)
+            TickersBindingSource.Current("Notes") = Myrtb.Text
+            TickersBindingSource.EndEdit()
+            TickersTableAdapter.Update(FibCEDataSet.Tickers)
+        Catch ex As Exception
+            ReportError("FormMain NotesMenuItem_Click line: " & Erl() & " ", ex)
+        Finally
+            NotesForm.Controls.Remove(Myrtb)
+            NotesForm.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Settings"
+
+    ''' <summary>
+    ''' The settings row with the defaults: 2 decimal places and right-click copying on. It is
+    ''' filled again so the row has the ID the database gave it.
+    ''' </summary>
+    Private Sub CreateSettings()
+        Try
+            SysSettingsBindingSource.AddNew()
+            SysSettingsBindingSource.Current("DecimalPlaces") = 2
+            SysSettingsBindingSource.Current("MouseCopy") = True
+            SysSettingsBindingSource.EndEdit()
+            SysSettingsTableAdapter.Update(FibCEDataSet.SysSettings)
+            SysSettingsTableAdapter.Fill(FibCEDataSet.SysSettings)
+        Catch ex As Exception
+            ReportError("FormMain CreateSettings line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub LoadSettings()
+        Try
+            Setting.DecimalPlaces = SysSettingsBindingSource.Current("DecimalPlaces")
+            Setting.MouseCopy = SysSettingsBindingSource.Current("MouseCopy")
+            CheckSettings()
+        Catch ex As Exception
+            ReportError("FormMain LoadSettings line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Moves the check marks of the Settings menu to what Setting holds.
+    ''' </summary>
+    Private Sub CheckSettings()
+        TSDecimal2.Checked = Setting.DecimalPlaces = 2
+        TSDecimal3.Checked = Setting.DecimalPlaces = 3
+        TSDecimal4.Checked = Setting.DecimalPlaces = 4
+        TSDecimal5.Checked = Setting.DecimalPlaces = 5
+        TSMouseCopy.Checked = Setting.MouseCopy
+        TSMouseNoCopy.Checked = Not Setting.MouseCopy
+    End Sub
+
+    Private Sub SaveSettings()
+        Try
+            SysSettingsBindingSource.Current("DecimalPlaces") = Setting.DecimalPlaces
+            SysSettingsBindingSource.Current("MouseCopy") = Setting.MouseCopy
+            SysSettingsBindingSource.EndEdit()
+            SysSettingsTableAdapter.Update(FibCEDataSet.SysSettings)
+        Catch ex As Exception
+            ReportError("FormMain SaveSettings line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Each item's text is its number of decimal places. What is shown is calculated again.
+    ''' </summary>
+    Private Sub TSDecimal2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSDecimal2.Click, TSDecimal3.Click, TSDecimal4.Click, TSDecimal5.Click
+        Try
+            Setting.DecimalPlaces = sender.Text
+            CheckSettings()
+            If lbl50.Text <> "" Then
+                If Calculate() Then
+                    SetChart1()
+                    SetChart2()
+                End If
+            End If
+        Catch ex As Exception
+            ReportError("FormMain TSDecimal_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub TSMouseCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSMouseCopy.Click, TSMouseNoCopy.Click
+        Try
+            Setting.MouseCopy = sender Is TSMouseCopy
+            SysSettingsBindingSource.Current("MouseCopy") = Setting.MouseCopy
+            CheckSettings()
+        Catch ex As Exception
+            ReportError("FormMain TSMouseCopy_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub SelectUserNameTSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectUserNameTSM.Click
+        Dim UserName As String
+        Try
+            UserName = InputBox("Please enter your name", "User Name", SysSetupBindingSource.Current("UserName").ToString)
+            If UserName = "" Then Exit Sub
+            SysSetupBindingSource.Current("UserName") = UserName
+            SysSetupBindingSource.EndEdit()
+            SysSetupTableAdapter.Update(FibCEDataSet.SysSetup)
+        Catch ex As Exception
+            ReportError("FormMain SelectUserNameTSM_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+#End Region
 End Class

@@ -131,11 +131,37 @@ Partial Public Class FormMain
         txtActual.Text = "" 'clear the actual retracement
         curTicker.RetracementPercentage = 0 'reset the retracement percentage 
         curTicker.ProjectionPercentage = 0
-        ' The chart is redrawn only when Calculate reports success.
+        ' The chart is redrawn, the results shown and the actual point opened for typing only when
+        ' Calculate reports success.
         If Calculate() Then
             SetChart1()
             SetChart2()
+            Panel2.Visible = True
+            txtActual.Enabled = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Only typing marks the actual point as the user's own; Calculate writes it too.
+    ''' </summary>
+    Private Sub txtActual_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActual.TextChanged
+        If txtActual.Focused Then txtActual.Tag = "Modified"
+    End Sub
+
+    ''' <summary>
+    ''' Calculates from the typed actual point. The mark is cleared once used, so a level label
+    ''' clicked afterwards is taken as the label's.
+    ''' </summary>
+    Private Sub btnRecalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecalculate.Click
+        Try
+            If Calculate() Then
+                SetChart1()
+                SetChart2()
+            End If
+            txtActual.Tag = ""
+        Catch ex As Exception
+            ReportError("FormMain btnRecalculate_Click line: " & Erl() & " ", ex)
+        End Try
     End Sub
 
     ''' <summary>
@@ -170,6 +196,19 @@ Partial Public Class FormMain
     Private Sub lbl50_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl50.TextChanged
         ' lblTarget always shows whatever lbl50 shows.
         lblTarget.Text = sender.text
+    End Sub
+
+    ''' <summary>
+    ''' lblReversal, beside "Possible trend reversal ...", follows the 61.8% level.
+    ''' </summary>
+    Private Sub lbl618_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl236.TextChanged, lbl618.TextChanged
+        lblReversal.Text = lbl618.Text
+    End Sub
+
+    Private Sub Panel2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel2.Paint
+        Dim r As Rectangle = New Rectangle(0, 0, Panel2.Width - 1, Panel2.Height - 1)
+        Dim b As New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.White, Color.WhiteSmoke, System.Drawing.Drawing2D.LinearGradientMode.Vertical)
+        e.Graphics.FillRectangle(b, r)
     End Sub
 
     Private Sub HiliteRetracement(ByVal labelBox As Label)
@@ -385,6 +424,175 @@ Partial Public Class FormMain
             ' Any load failure sets DaysLeft to zero before the error is reported.
             ProdStatus.StatusInfo.DaysLeft = 0
             ReportError("formMain Load line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Reads this installation's SysSetup row into ProdStatus, creating it with a new product ID
+    ''' on the first start, and the serial number of the system's disk volume.
+    ''' </summary>
+    Private Sub CheckSystem()
+        Try
+            If SysSetupBindingSource.Count = 0 Then
+                SysSetupBindingSource.AddNew()
+                SysSetupBindingSource.Current("PID") = Guid.NewGuid.ToString("N").Substring(0, 15).ToUpper
+                SysSetupBindingSource.EndEdit()
+                SysSetupTableAdapter.Update(FibCEDataSet.SysSetup)
+                SysSetupTableAdapter.Fill(FibCEDataSet.SysSetup)
+            End If
+            With ProdStatus.StatusInfo
+                .PID = SysSetupBindingSource.Current("PID")
+                .ExpReason.ReasonCode = Val(SysSetupBindingSource.Current("RC").ToString)
+                .ExpReason.CodeValue = SysSetupBindingSource.Current("CodeVal").ToString
+                .ExpReason.DBValue = SysSetupBindingSource.Current("DVal").ToString
+            End With
+            Dim disk As New System.Management.ManagementObject("Win32_LogicalDisk.DeviceID=""C:""")
+            disk.Get()
+            ProdStatus.StatusInfo.HDSN = disk("VolumeSerialNumber").ToString
+        Catch ex As Exception
+            ReportError("FormMain CheckSystem line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+#Region "SFB"
+
+    ''' <summary>
+    ''' SFB announces itself with WM_SFBConnect, its window in wParam, and leaves with
+    ''' WM_SFBDisconnect. Registered messages are never below &amp;HC000.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        If m.Msg >= &HC000 Then
+            Select Case m.Msg
+                Case aMessage.SFBConnect
+                    SFBWinh = m.WParam.ToString
+                    Connected = True
+                    ToolStripConnectionStatusLabel.Text = "Connected to SFB"
+                Case aMessage.SFBDisconnect
+                    SFBWinh = Nothing
+                    Connected = False
+                    ToolStripConnectionStatusLabel.Text = ToolStripConnectionStatusLabel.Tag
+            End Select
+        End If
+        MyBase.WndProc(m)
+    End Sub
+
+    Private Sub ToolStripConnectionStatusLabel_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripConnectionStatusLabel.TextChanged
+        If Connected Then
+            ToolStripConnectionStatusLabel.Image = My.Resources.Connect
+        Else
+            ToolStripConnectionStatusLabel.Image = Nothing
+        End If
+        btnCommunicate.Visible = Connected
+    End Sub
+
+    ''' <summary>
+    ''' Sends the current leg to SFB: its high and low price between Begin and End.
+    ''' </summary>
+    Private Sub btnCommunicate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCommunicate.Click
+        Try
+            SendMessage(SFBWinh, aMessage.SFBBegin, Handle, "")
+            SendMessage(SFBWinh, aMessage.SFBHigh, Handle, Num(Math.Max(curTicker.StartPrice, curTicker.EndPrice)))
+            SendMessage(SFBWinh, aMessage.SFBLow, Handle, Num(Math.Min(curTicker.StartPrice, curTicker.EndPrice)))
+            SendMessage(SFBWinh, aMessage.SFBEnd, Handle, "")
+        Catch ex As Exception
+            ReportError("FormMain btnCommunicate_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Menus"
+
+    ''' <summary>
+    ''' Prints the calculator as it stands on the screen, after a preview of the page.
+    ''' </summary>
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
+        Try
+            pimage = New Bitmap(Width, Height)
+            DrawToBitmap(pimage, New Rectangle(0, 0, Width, Height))
+            PD = New System.Drawing.Printing.PrintDocument
+            PrintPreviewDialog1.Document = PD
+            PrintDialog1.Document = PD
+            If PrintPreviewDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
+                If PrintDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then PD.Print()
+            End If
+        Catch ex As Exception
+            ReportError("FormMain PrintToolStripMenuItem_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The captured form, scaled down to the page's margins where it is wider.
+    ''' </summary>
+    Private Sub PD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD.PrintPage
+        Dim Ratio As Double = Math.Min(1, e.MarginBounds.Width / pimage.Width)
+        e.Graphics.DrawImage(pimage, e.MarginBounds.Left, e.MarginBounds.Top, CInt(pimage.Width * Ratio), CInt(pimage.Height * Ratio))
+    End Sub
+
+    Private Sub TSInstructions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSInstructions.Click
+        Try
+            System.Diagnostics.Process.Start("http://www.vendor.example/FibTimer/Instructions.aspx")
+        Catch ex As Exception
+            ReportError("FormMain TSInstructions_Click line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub DownloadAFreeTrialOfSFBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadAFreeTrialOfSFBToolStripMenuItem.Click
+        Try
+            System.Diagnostics.Process.Start("http://www.vendor.example/SFB/FreeTrial.aspx")
+        Catch ex As Exception
+            ReportError("FormMain DownloadAFreeTrialOfSFB line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub DownloadAFreeTrialOfSFXToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadAFreeTrialOfSFXToolStripMenuItem.Click
+        Try
+            System.Diagnostics.Process.Start("http://www.vendor.example/SFX/FreeTrial.aspx")
+        Catch ex As Exception
+            ReportError("FormMain DownloadAFreeTrialOfSFX line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
+    Private Sub TSAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSAbout.Click
+        About.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Asks the licence service to upgrade this user.
+    ''' </summary>
+    Private Sub UpgradeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpgradeToolStripMenuItem.Click
+        Dim aTransmission As New TransmissionForm
+        aTransmission.Transmission = TransmissionType.UpgradeRegistration
+        aTransmission.Show()
+        aTransmission.BeginTransmission()
+    End Sub
+
+    Private Sub FeedbackAndQuestionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FeedbackAndQuestionsToolStripMenuItem.Click
+        Feedback.ShowDialog(Me)
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' PrevTab keeps the tab being left. The second tab shows the vendor's sites, the next one
+    ''' each time it is entered.
+    ''' </summary>
+    Private Sub TabControl1_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabControl1.Selecting
+        PrevTab = TabControl1.SelectedIndex
+    End Sub
+
+    Private Sub TabControl1_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControl1.Selected
+        Try
+            DisplayingSites = e.TabPage Is TabPage2
+            If DisplayingSites And Sites.Count > 0 Then
+                curSiteNumber = curSiteNumber Mod Sites.Count + 1
+                WebBrowser1.Navigate(Sites(curSiteNumber).SiteURL)
+            End If
+        Catch ex As Exception
+            ReportError("FormMain TabControl1_Selected line: " & Erl() & " ", ex)
         End Try
     End Sub
 End Class

@@ -2,13 +2,14 @@ Option Strict On
 Option Explicit On
 
 
+Namespace My
 <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "9.0.0.0"),  _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
-Partial Friend NotInheritable Class Settings
+Partial Friend NotInheritable Class MySettings
     Inherits Global.System.Configuration.ApplicationSettingsBase
     
-    Private Shared defaultInstance As Settings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New Settings), Settings)
+    Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings), MySettings)
     
 #Region "My.Settings Auto-Save Functionality"
 #If _MyType = "WindowsForms" Then
@@ -25,7 +26,7 @@ Partial Friend NotInheritable Class Settings
 #End If
 #End Region
     
-    Public Shared ReadOnly Property [Default]() As Settings
+    Public Shared ReadOnly Property [Default]() As MySettings
         Get
             
 #If _MyType = "WindowsForms" Then
@@ -72,6 +73,7 @@ Partial Friend NotInheritable Class Settings
         End Get
     End Property
 End Class
+End Namespace
 
 Namespace My
     
@@ -81,9 +83,9 @@ Namespace My
     Friend Module MySettingsProperty
         
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
-        Friend ReadOnly Property Settings() As Global.Fibonacci.Settings
+        Friend ReadOnly Property Settings() As Global.Fibonacci.My.MySettings
             Get
-                Return Global.Fibonacci.Settings.Default
+                Return Global.Fibonacci.My.MySettings.Default
             End Get
         End Property
     End Module

@@ -226,6 +226,120 @@ End Namespace
 
 Namespace com.belvirio.www
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Web.Services.WebServiceBindingAttribute(Name:="FB3006Soap", [Namespace]:="http://www.belvirio.com/belvirio/jigarosoftware/FIB/")>  _
+    Public Class FB3006
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+        Private GetSitesOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private UpgradeUserOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private useDefaultCredentialsSetExplicitly As Boolean
+        
+        Public Sub New()
+            MyBase.New
+            Me.Url = Global.Fibonacci.My.MySettings.Default.Fibonacci_com_belvirio_www_FB3006
+            If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
+                Me.UseDefaultCredentials = true
+                Me.useDefaultCredentialsSetExplicitly = false
+            Else
+                Me.useDefaultCredentialsSetExplicitly = true
+            End If
+        End Sub
+        
+        Public Shadows Property Url() As String
+            Get
+                Return MyBase.Url
+            End Get
+            Set
+                If (((Me.IsLocalFileSystemWebService(MyBase.Url) = true)  _
+                            AndAlso (Me.useDefaultCredentialsSetExplicitly = false))  _
+                            AndAlso (Me.IsLocalFileSystemWebService(value) = false)) Then
+                    MyBase.UseDefaultCredentials = false
+                End If
+                MyBase.Url = value
+            End Set
+        End Property
+        
+        Public Shadows Property UseDefaultCredentials() As Boolean
+            Get
+                Return MyBase.UseDefaultCredentials
+            End Get
+            Set
+                MyBase.UseDefaultCredentials = value
+                Me.useDefaultCredentialsSetExplicitly = true
+            End Set
+        End Property
+        
+        Public Event GetSitesCompleted As GetSitesCompletedEventHandler
+        
+        Public Event UpgradeUserCompleted As UpgradeUserCompletedEventHandler
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.belvirio.com/belvirio/jigarosoftware/FIB/GetSites", RequestNamespace:="http://www.belvirio.com/belvirio/jigarosoftware/FIB/", ResponseNamespace:="http://www.belvirio.com/belvirio/jigarosoftware/FIB/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetSites(ByVal PID As String, ByVal HDSN As String, ByVal Version As String) As FB3007Users
+            Dim results() As Object = Me.Invoke("GetSites", New Object() {PID, HDSN, Version})
+            Return CType(results(0),FB3007Users)
+        End Function
+        
+        Public Overloads Sub GetSitesAsync(ByVal PID As String, ByVal HDSN As String, ByVal Version As String)
+            Me.GetSitesAsync(PID, HDSN, Version, Nothing)
+        End Sub
+        
+        Public Overloads Sub GetSitesAsync(ByVal PID As String, ByVal HDSN As String, ByVal Version As String, ByVal userState As Object)
+            If (Me.GetSitesOperationCompleted Is Nothing) Then
+                Me.GetSitesOperationCompleted = AddressOf Me.OnGetSitesOperationCompleted
+            End If
+            Me.InvokeAsync("GetSites", New Object() {PID, HDSN, Version}, Me.GetSitesOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnGetSitesOperationCompleted(ByVal arg As Object)
+            If (Not (Me.GetSitesCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent GetSitesCompleted(Me, New GetSitesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.belvirio.com/belvirio/jigarosoftware/FIB/UpgradeUser", RequestNamespace:="http://www.belvirio.com/belvirio/jigarosoftware/FIB/", ResponseNamespace:="http://www.belvirio.com/belvirio/jigarosoftware/FIB/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function UpgradeUser(ByVal PID As String, ByVal HDSN As String, ByVal Version As String) As FB3007Users
+            Dim results() As Object = Me.Invoke("UpgradeUser", New Object() {PID, HDSN, Version})
+            Return CType(results(0),FB3007Users)
+        End Function
+        
+        Public Overloads Sub UpgradeUserAsync(ByVal PID As String, ByVal HDSN As String, ByVal Version As String)
+            Me.UpgradeUserAsync(PID, HDSN, Version, Nothing)
+        End Sub
+        
+        Public Overloads Sub UpgradeUserAsync(ByVal PID As String, ByVal HDSN As String, ByVal Version As String, ByVal userState As Object)
+            If (Me.UpgradeUserOperationCompleted Is Nothing) Then
+                Me.UpgradeUserOperationCompleted = AddressOf Me.OnUpgradeUserOperationCompleted
+            End If
+            Me.InvokeAsync("UpgradeUser", New Object() {PID, HDSN, Version}, Me.UpgradeUserOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnUpgradeUserOperationCompleted(ByVal arg As Object)
+            If (Not (Me.UpgradeUserCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent UpgradeUserCompleted(Me, New UpgradeUserCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        Private Function IsLocalFileSystemWebService(ByVal url As String) As Boolean
+            If ((url Is Nothing)  _
+                        OrElse (url Is String.Empty)) Then
+                Return false
+            End If
+            Dim wsUri As System.Uri = New System.Uri(url)
+            If ((wsUri.Port >= 1024)  _
+                        AndAlso (String.Compare(wsUri.Host, "localHost", System.StringComparison.OrdinalIgnoreCase) = 0)) Then
+                Return true
+            End If
+            Return false
+        End Function
+    End Class
+    
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.1433"),  _
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _

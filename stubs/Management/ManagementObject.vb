@@ -1,7 +1,6 @@
 ' Stands in for WMI's System.Management, which Mono does not implement. Only what the program
 ' calls is here: a ManagementObject for Win32_LogicalDisk whose VolumeSerialNumber is read from
 ' the volume that holds the root filesystem "/", the Linux counterpart of the system drive.
-Option Strict On
 
 Imports System.IO
 Imports System.Runtime.InteropServices

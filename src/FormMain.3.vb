@@ -512,9 +512,9 @@ Partial Public Class FormMain
             PD = New System.Drawing.Printing.PrintDocument
             PrintPreviewDialog1.Document = PD
             PrintDialog1.Document = PD
-            If PrintPreviewDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
-                If PrintDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then PD.Print()
-            End If
+            ' The preview's Close returns Cancel, never OK, so the print dialog follows it anyway.
+            PrintPreviewDialog1.ShowDialog(Me)
+            If PrintDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then PD.Print()
         Catch ex As Exception
             ReportError("FormMain PrintToolStripMenuItem_Click line: " & Erl() & " ", ex)
         End Try
@@ -580,8 +580,9 @@ Partial Public Class FormMain
     ''' PrevTab keeps the tab being left. The second tab shows the vendor's sites, the next one
     ''' each time it is entered.
     ''' </summary>
-    Private Sub TabControl1_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabControl1.Selecting
-        PrevTab = TabControl1.SelectedIndex
+    Private Sub TabControl1_Deselecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabControl1.Deselecting
+        ' Mono has already moved SelectedIndex to the new tab in Selecting; Deselecting's tab is the one left.
+        PrevTab = e.TabPageIndex
     End Sub
 
     Private Sub TabControl1_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControl1.Selected

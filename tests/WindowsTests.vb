@@ -1,0 +1,79 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+
+''' <summary>
+''' The Windows parts: the error dialog (reached through the Help links), the tabs and Print.
+''' </summary>
+Public Class WindowsTests
+    <Fact>
+    Public Sub EachHelpLinkEndsInTheErrorDialogAndOKClosesIt()
+        NewDatabase()
+        Dim Main As Fibonacci.FormMain = Start()
+        Try
+            For Each Link As ToolStripItem In {Main.TSInstructions, Main.DownloadAFreeTrialOfSFBToolStripMenuItem, Main.DownloadAFreeTrialOfSFXToolStripMenuItem}
+                Seen.Clear()
+                Answering(Sub() Link.PerformClick(), Sub(aForm) ClickButton(aForm, "OK"))
+                Assert.Single(Seen)
+                Assert.Contains("FormMain " & Link.Name.Replace("ToolStripMenuItem", ""), Seen(0))
+                Assert.Contains("Cannot find the specified file", Seen(0))
+                Assert.Empty(Application.OpenForms.OfType(Of Fibonacci.DialogError))
+            Next
+        Finally
+            Main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SwitchingToTheSecondTabAndBackKeepsTheTabLeft()
+        NewDatabase()
+        Seen.Clear()
+        Dim Main As Fibonacci.FormMain = Start()
+        Dim PrevTab As FieldInfo = GetType(Fibonacci.FormMain).GetField("PrevTab", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Try
+            Answering(Sub() Main.TabControl1.SelectedIndex = 1)
+            Assert.Equal(0, CInt(PrevTab.GetValue(Main)))
+            Answering(Sub() Main.TabControl1.SelectedTab = Main.TabPage1)
+            Assert.Equal(1, CInt(PrevTab.GetValue(Main)))
+            Assert.Empty(Seen)
+        Finally
+            Main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintPreviewsThePageOfTheCalculator()
+        NewDatabase()
+        Dim Main As Fibonacci.FormMain = Start()
+        Try
+            Main.BindingNavigatorAddNewItem.PerformClick()
+            Main.TickerSymbolTextBox.Text = "ABC"
+            Main.txtStartPrice.Text = "100"
+            Main.txtEndPrice.Text = "150"
+            Answering(Sub() Main.btnCalculate.PerformClick())
+            Seen.Clear()
+            ' Mono loses the preview's Close while it is drawing; it is closed again after its message.
+            Answering(Sub() Main.PrintToolStripMenuItem.PerformClick(), Sub(aForm)
+                                                                           aForm.Close()
+                                                                           Main.PrintPreviewDialog1.Close()
+                                                                       End Sub)
+            Assert.Contains(Seen, Function(Text) Text.Contains("| Page |"))
+            Assert.Contains(Seen, Function(Text) Text.StartsWith("Print | Printer"))
+            Assert.DoesNotContain(Seen, Function(Text) Text.Contains("FormMain"))
+            ' With no printer neither Mono nor .NET draws a page, so PD's PrintPage is raised by hand.
+            Dim Page As New Bitmap(850, 1100)
+            Using Paper As Graphics = Graphics.FromImage(Page)
+                Paper.Clear(Color.White)
+                GetType(Fibonacci.FormMain).GetMethod("PD_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {Main.PrintPreviewDialog1.Document, New PrintPageEventArgs(Paper, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), New PageSettings)})
+            End Using
+            Dim Inked As Integer = 0
+            For X As Integer = 0 To Page.Width - 1 Step 5
+                For Y As Integer = 0 To Page.Height - 1 Step 5
+                    If Page.GetPixel(X, Y).ToArgb <> Color.White.ToArgb Then Inked += 1
+                Next
+            Next
+            Assert.True(Inked > 5000, "page nearly blank: " & Inked)
+        Finally
+            Main.Close()
+        End Try
+    End Sub
+End Class

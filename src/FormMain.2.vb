@@ -279,7 +279,8 @@ Partial Public Class FormMain
 
     Private Sub NewTicker()
         Try
-            TickersBindingSource.AddNew()
+            ' Mono's BindingSource.AddNew leaves the position where it was: move to the new row.
+            TickersBindingSource.Position = TickersBindingSource.IndexOf(TickersBindingSource.AddNew())
             ClearLevels()
             OpenTicker(True)
             TickerSymbolTextBox.Focus()
@@ -289,18 +290,19 @@ Partial Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Opens the symbol and price fields for an edit, with Cancel and Save, and holds the
-    ''' navigator and ComboBox1 until the edit ends; or closes them again.
+    ''' Opens the symbol and price fields for an edit, with Cancel and Save, and holds New Ticker,
+    ''' Modify and ComboBox1 until the edit ends (Delete, on the navigator too, serves Modify); or
+    ''' closes them again.
     ''' </summary>
     Private Sub OpenTicker(ByVal Editing As Boolean)
         TickerSymbolTextBox.Enabled = Editing
         txtStartPrice.Enabled = Editing
         txtEndPrice.Enabled = Editing
         ToolStrip1.Enabled = Editing
-        TickersBindingNavigator.Enabled = Not Editing
+        BindingNavigatorAddNewItem.Enabled = Not Editing
         ComboBox1.Enabled = Not Editing
         If Not Editing Then TSBDeleteItem.Enabled = False
-        BindingNavigatorModify.Enabled = Not IsNothing(TickersBindingSource.Current)
+        BindingNavigatorModify.Enabled = Not Editing And Not IsNothing(TickersBindingSource.Current)
     End Sub
 
     ''' <summary>
@@ -319,6 +321,14 @@ Partial Public Class FormMain
         Panel2.Visible = False
         Surface.Clear()
         Surface.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' An empty price is Null, as Windows' binding reads it. Mono's binding can't read it, and
+    ''' would keep the focus in the empty field.
+    ''' </summary>
+    Private Sub Price_Parse(ByVal sender As Object, ByVal e As System.Windows.Forms.ConvertEventArgs)
+        If e.Value.ToString = "" Then e.Value = DBNull.Value
     End Sub
 
     Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
@@ -357,7 +367,11 @@ Partial Public Class FormMain
     Private Sub TSBSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBSave.Click
         Dim Position As Integer
         Try
-            Validate()
+            ' Writes what was typed into the row; Mono's Validate does nothing, and a click on
+            ' the toolbar leaves the focus in the last field typed in.
+            For Each aBinding As Binding In BindingContext(TickersBindingSource).Bindings
+                aBinding.WriteValue()
+            Next
             TickersBindingSource.Current("RetracementPercentage") = curTicker.RetracementPercentage
             TickersBindingSource.Current("ProjectionPercentage") = curTicker.ProjectionPercentage
             TickersBindingSource.Current("DirectionUp") = rdioDirectionUp.Checked

@@ -415,6 +415,8 @@ Partial Public Class FormMain
             ' created before LoadSettings reads them.
             If SysSettingsBindingSource.Count = 0 Then CreateSettings()
             LoadSettings() 'load the system settings
+            AddHandler txtStartPrice.DataBindings("Text").Parse, AddressOf Price_Parse
+            AddHandler txtEndPrice.DataBindings("Text").Parse, AddressOf Price_Parse
             Me.TickersTableAdapter.Fill(Me.FibCEDataSet.Tickers)
             ' btnCalculate.Tag holds the time the form loaded.
             btnCalculate.Tag = Now

@@ -127,6 +127,13 @@ Public Module Harness
     End Sub
 
     ''' <summary>
+    ''' Presses a mouse button on a control, so that its own MouseDown handlers run.
+    ''' </summary>
+    Public Sub MouseDown(ByVal aControl As Control, Optional ByVal Button As MouseButtons = MouseButtons.Left)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(aControl, {New MouseEventArgs(Button, 1, 2, 2, 0)})
+    End Sub
+
+    ''' <summary>
     ''' The stand-in for the vendor's services, started once and left running.
     ''' </summary>
     Public Function MailFolder() As String

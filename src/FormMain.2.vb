@@ -331,6 +331,24 @@ Partial Public Class FormMain
         If e.Value.ToString = "" Then e.Value = DBNull.Value
     End Sub
 
+    ''' <summary>
+    ''' The direction buttons show the chosen ticker's saved direction, which Calculate takes
+    ''' from them; a ticker with none yet leaves both unchecked.
+    ''' </summary>
+    Private Sub TickersBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TickersBindingSource.CurrentChanged
+        Try
+            If IsNothing(TickersBindingSource.Current) OrElse IsDBNull(TickersBindingSource.Current("DirectionUp")) Then
+                rdioDirectionUp.Checked = False
+                rdioDirectionDown.Checked = False
+            Else
+                rdioDirectionUp.Checked = TickersBindingSource.Current("DirectionUp")
+                rdioDirectionDown.Checked = Not rdioDirectionUp.Checked
+            End If
+        Catch ex As Exception
+            ReportError("FormMain TickersBindingSource_CurrentChanged line: " & Erl() & " ", ex)
+        End Try
+    End Sub
+
     Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
         NewTicker()
     End Sub
@@ -361,8 +379,9 @@ Partial Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Writes the ticker with its picked levels and direction. The table is filled again so a
-    ''' new ticker gets the ID the database gave it, and the saved ticker stays current.
+    ''' Writes the ticker with its picked levels; Calculate has put the direction into it. The
+    ''' table is filled again so a new ticker gets the ID the database gave it, and the saved
+    ''' ticker stays current.
     ''' </summary>
     Private Sub TSBSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBSave.Click
         Dim Position As Integer
@@ -374,7 +393,6 @@ Partial Public Class FormMain
             Next
             TickersBindingSource.Current("RetracementPercentage") = curTicker.RetracementPercentage
             TickersBindingSource.Current("ProjectionPercentage") = curTicker.ProjectionPercentage
-            TickersBindingSource.Current("DirectionUp") = rdioDirectionUp.Checked
             TickersBindingSource.EndEdit()
             Position = TickersBindingSource.Position
             TickersTableAdapter.Update(FibCEDataSet.Tickers)

@@ -22,6 +22,7 @@ Public Class TickerTests
             Answering(Sub()
                           Main.BindingNavigatorModify.PerformClick()
                           Main.txtEndPrice.Text = "160"
+                          Main.btnCalculate.PerformClick()
                           Main.TSBSave.PerformClick()
                       End Sub)
             Answering(Sub() Main.NotesMenuItem.PerformClick(), Sub(Notes)
@@ -36,6 +37,8 @@ Public Class TickerTests
                           Main = Restart(Main)
                       End Sub)
             Assert.Equal("AAA 100 160 buy at 130", String.Join(" ", Main.FibCEDataSet.Tickers.Select(Function(Row) String.Join(" ", Row.TickerSymbol, Row.StartPrice, Row.EndPrice, Row.Notes))))
+            Main.btnCalculate.PerformClick()
+            Assert.Equal("160.00", Main.lblProjectedTarget.Text)
             Assert.Equal(1, Seen.Count)
         Finally
             Main.Close()

@@ -4,7 +4,7 @@ Public NotInheritable Class About
 
     Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Version.Text = "Version " & Me.ProductVersion
+            Version.Text = "Version " & Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString
             ProductID.Text = ProdStatus.StatusInfo.PID
             Copyright.Text = My.Application.Info.Copyright
             SetDaysLabel()
@@ -43,9 +43,11 @@ Public NotInheritable Class About
     End Sub
 
     Private Sub btnAddDays_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDays.Click
-
+        Try
         System.Diagnostics.Process.Start("http://www.renewals.example/RenewFibTimer.aspx?ProdID=" & ProdStatus.StatusInfo.PID & "&custom=" & ProdStatus.Encypher(ProdStatus.StatusInfo.HDSN))
-
+        Catch ex As Exception
+            ReportError("About btnAddDays_Click line: " & Erl() & " ", ex)
+        End Try
 
     End Sub
 

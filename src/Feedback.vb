@@ -67,7 +67,7 @@ Public Class Feedback
                         ToolTip1.Show("A Name is Required", TextBoxInput)
                     Else
                         SenderName = TextBoxInput.Text
-                        FeedbackEmail.Subject = "Feedback from " & TextBoxInput.Text & " about " & Me.ProductName & " " & Me.ProductVersion
+                        FeedbackEmail.Subject = "Feedback from " & TextBoxInput.Text & " about " & Me.ProductName & " " & Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString
                         ' Shows any address already stored, so a user who went back and forward
                         ' again sees the earlier entry.
                         TextBoxInput.Text = FeedbackEmail.Sender

@@ -31,7 +31,7 @@ Public Class TransmissionForm
     Sub RefreshUsage()
         Try
             Licence = New www.FB3006
-            Licence.GetSitesAsync(ProdStatus.StatusInfo.PID, ProdStatus.StatusInfo.HDSN, ProductVersion)
+            Licence.GetSitesAsync(ProdStatus.StatusInfo.PID, ProdStatus.StatusInfo.HDSN, Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString)
         Catch ex As Exception
             ReportError("TransmissionForm RefreshUsage line: " & Erl() & " ", ex)
             EndTransmission()
@@ -49,7 +49,7 @@ Public Class TransmissionForm
                     Mail.SendEmailAsync(FeedbackEmail, True)
                 Case TransmissionType.UpgradeRegistration
                     Licence = New www.FB3006
-                    Licence.UpgradeUserAsync(ProdStatus.StatusInfo.PID, ProdStatus.StatusInfo.HDSN, ProductVersion)
+                    Licence.UpgradeUserAsync(ProdStatus.StatusInfo.PID, ProdStatus.StatusInfo.HDSN, Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString)
             End Select
         Catch ex As Exception
             ReportError("TransmissionForm BeginTransmission line: " & Erl() & " ", ex)

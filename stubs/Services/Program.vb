@@ -1,201 +1,74 @@
-' Stand-in for the vendor's web services: the licence service FB3007 (/FB3007.asmx) and its
-' EmailService (/EmailService.asmx). One HttpListener on 127.0.0.1 answers the SOAP 1.1
-' requests that the program's proxies (com.belvirio.www.FB3006, com.belvirio.Email.EmailService)
-' send. This file holds the listener and the SOAP envelope handling.
-Imports System.Configuration
-Imports System.IO
-Imports System.Net
-Imports System.Text
-Imports System.Threading
-Imports System.Xml
+''' <summary>
+''' Stand-in for the vendor's web services: the licence service FB3007 and its EmailService.
+''' One HttpListener on 127.0.0.1 (port: the Port setting) answers the SOAP 1.1 requests of the
+''' program's proxies, dispatching on the operation in the request's body. The licence service
+''' always refuses: GetSites and UpgradeUser grant no days. SendEmail writes each message into the
+''' mail folder beside Services.exe, one file a message. Anything else is answered with a Fault.
+''' </summary>
+Module Program
+    Const SoapNs As String = "http://schemas.xmlsoap.org/soap/envelope/"
+    Dim MailFolder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "mail")
+    Dim Count As Integer
 
-''' <summary>A request that cannot be served; it is answered with a SOAP Fault.</summary>
-Public Class SoapFaultException
-    Inherits Exception
-    Public ReadOnly Property FaultCode As String
-    Public Sub New(faultCode As String, message As String)
-        MyBase.New(message)
-        Me.FaultCode = faultCode
-    End Sub
-End Class
-
-Public Module Program
-
-    Public Const SoapNs As String = "http://schemas.xmlsoap.org/soap/envelope/"
-
-    Public Function Main(args As String()) As Integer
-        Dim portText = If(ConfigurationManager.AppSettings("Port"), "8731")
-        Dim port As Integer
-        If Not Integer.TryParse(portText, port) OrElse port < 1 OrElse port > 65535 Then
-            Console.Error.WriteLine("Bad Port setting: " & portText)
-            Return 2
-        End If
-        Dim folder = If(ConfigurationManager.AppSettings("MailFolder"), "mail")
-        If folder.Trim() = "" Then folder = "mail"
-        Mail.Folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder)
-        Directory.CreateDirectory(Mail.Folder)
-
-        Dim prefix = "http://127.0.0.1:" & port & "/"
-        Dim listener As New HttpListener()
-        listener.Prefixes.Add(prefix)
-        listener.Start()
-        Console.WriteLine("Listening on " & prefix)
-        Console.Out.Flush()
+    Sub Main()
+        IO.Directory.CreateDirectory(MailFolder)
+        Dim Listener As New HttpListener
+        Listener.Prefixes.Add("http://127.0.0.1:" & ConfigurationManager.AppSettings("Port") & "/")
+        Listener.Start()
+        Console.WriteLine("Listening on " & Listener.Prefixes(0))
         Do
-            Dim context = listener.GetContext()
-            ThreadPool.QueueUserWorkItem(Sub(state) Serve(context))
+            Serve(Listener.GetContext)
         Loop
-    End Function
+    End Sub
 
-    Private Sub Serve(context As HttpListenerContext)
-        Dim response = context.Response
+    Sub Serve(ByVal Context As HttpListenerContext)
+        Dim Answer As String
         Try
-            Dim path = context.Request.Url.AbsolutePath
-            Dim isLicence = String.Equals(path, "/FB3007.asmx", StringComparison.OrdinalIgnoreCase)
-            Dim isMail = String.Equals(path, "/EmailService.asmx", StringComparison.OrdinalIgnoreCase)
-            If Not isLicence AndAlso Not isMail Then
-                response.StatusCode = 404
-                Return
-            End If
-            Dim status = 200
-            Dim answer As String
-            Try
-                If context.Request.HttpMethod <> "POST" Then
-                    Throw New SoapFaultException("soap:Client", "Only SOAP 1.1 POST requests are served here.")
-                End If
-                Dim operation = ReadOperation(context.Request)
-                If isLicence Then
-                    answer = Licence.Answer(operation)
-                Else
-                    answer = Mail.Answer(operation, context.Request.RemoteEndPoint)
-                End If
-            Catch ex As SoapFaultException
-                status = 500
-                answer = Fault(ex.FaultCode, ex.Message)
-            Catch ex As Exception
-                status = 500
-                answer = Fault("soap:Server", ex.Message)
-            End Try
-            Dim bytes = New UTF8Encoding(False).GetBytes(answer)
-            response.StatusCode = status
-            response.ContentType = "text/xml; charset=utf-8"
-            response.ContentLength64 = bytes.Length
-            response.OutputStream.Write(bytes, 0, bytes.Length)
+            Dim Request As New XmlDocument
+            Request.Load(Context.Request.InputStream)
+            Dim Operation As XmlElement = Request.SelectSingleNode("/*[local-name()='Envelope']/*[local-name()='Body']/*")
+            Dim Ns As String = Operation.NamespaceURI
+            Dim Result As String
+            Select Case Operation.LocalName
+                Case "GetSites", "UpgradeUser"
+                    Result = Element("HDSN", Ns, Value(Operation, "HDSN")) & Element("PID", Ns, Value(Operation, "PID")) & _
+                             Element("DaysLeft", Ns, "0") & Element("Msg", Ns, "No usage days are available for this product ID.")
+                Case "SendEmail"
+                    Deliver(Operation, Context.Request.RemoteEndPoint.Address.ToString)
+                    Result = "Your message has been sent."
+                Case Else
+                    Throw New Exception("Unknown operation " & Operation.LocalName)
+            End Select
+            Answer = Element(Operation.LocalName & "Response", Ns, Element(Operation.LocalName & "Result", Ns, Result, False), False)
         Catch ex As Exception
-            Console.Error.WriteLine("Request failed: " & ex.Message)
-        Finally
-            Try
-                response.Close()
-            Catch
-            End Try
+            Context.Response.StatusCode = 500
+            Answer = "<soap:Fault><faultcode>soap:Client</faultcode><faultstring>" & Security.SecurityElement.Escape(ex.Message) & "</faultstring></soap:Fault>"
         End Try
+        Dim Bytes As Byte() = Text.Encoding.UTF8.GetBytes("<?xml version=""1.0"" encoding=""utf-8""?><soap:Envelope xmlns:soap=""" & SoapNs & """><soap:Body>" & Answer & "</soap:Body></soap:Envelope>")
+        Context.Response.ContentType = "text/xml; charset=utf-8"
+        Context.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
+        Context.Response.Close()
     End Sub
 
     ''' <summary>
-    ''' Parses the envelope and returns the operation element (the first child of soap:Body).
-    ''' When a SOAPAction header is sent it must name that same element.
+    ''' Writes the message of SendEmail's Info as one file: its headers, then the body.
     ''' </summary>
-    Private Function ReadOperation(request As HttpListenerRequest) As XmlElement
-        Dim doc As New XmlDocument()
-        doc.XmlResolver = Nothing
-        Dim settings As New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Prohibit, .XmlResolver = Nothing}
-        Try
-            Using reader = XmlReader.Create(request.InputStream, settings)
-                doc.Load(reader)
-            End Using
-        Catch ex As XmlException
-            Throw New SoapFaultException("soap:Client", "The request is not well-formed XML: " & ex.Message)
-        End Try
-        Dim envelope = doc.DocumentElement
-        If envelope Is Nothing OrElse envelope.LocalName <> "Envelope" OrElse envelope.NamespaceURI <> SoapNs Then
-            Throw New SoapFaultException("soap:VersionMismatch", "Expected a SOAP 1.1 Envelope.")
-        End If
-        Dim body = Child(envelope, "Body", SoapNs)
-        Dim operation = If(body Is Nothing, Nothing, FirstElement(body))
-        If operation Is Nothing Then
-            Throw New SoapFaultException("soap:Client", "The SOAP Body holds no operation.")
-        End If
-        Dim action = request.Headers("SOAPAction")
-        If action IsNot Nothing Then
-            action = action.Trim().Trim(""""c)
-            If action <> "" AndAlso action <> operation.NamespaceURI & operation.LocalName Then
-                Throw New SoapFaultException("soap:Client", "SOAPAction " & action & " does not match the body element " & operation.LocalName & ".")
-            End If
-        End If
-        Return operation
+    Sub Deliver(ByVal Operation As XmlElement, ByVal Caller As String)
+        Dim Info As XmlElement = Operation.SelectSingleNode("*[local-name()='Info']")
+        Dim Message As String = "From: " & Value(Info, "Sender") & vbCrLf & "To: " & Value(Info, "Recipient") & vbCrLf & _
+                                "Reply-To: " & Value(Info, "ReplyTo") & vbCrLf & "Subject: " & Value(Info, "Subject") & vbCrLf
+        If Value(Operation, "IncludeIP") = "true" Then Message &= "X-Sender-IP: " & Caller & vbCrLf
+        Count += 1
+        IO.File.WriteAllText(IO.Path.Combine(MailFolder, Now.ToString("yyyyMMdd-HHmmss-fff-") & Count & ".eml"), Message & vbCrLf & Value(Info, "Body"))
+    End Sub
+
+    Function Value(ByVal Parent As XmlElement, ByVal Name As String) As String
+        Dim Node As XmlNode = Parent.SelectSingleNode("*[local-name()='" & Name & "']")
+        If IsNothing(Node) Then Return "" Else Return Node.InnerText
     End Function
 
-    Public Function FirstElement(parent As XmlNode) As XmlElement
-        For Each node As XmlNode In parent.ChildNodes
-            If TypeOf node Is XmlElement Then Return DirectCast(node, XmlElement)
-        Next
-        Return Nothing
+    Function Element(ByVal Name As String, ByVal Ns As String, ByVal Content As String, Optional ByVal Escape As Boolean = True) As String
+        If Escape Then Content = Security.SecurityElement.Escape(Content)
+        Return "<" & Name & " xmlns=""" & Ns & """>" & Content & "</" & Name & ">"
     End Function
-
-    Public Function Child(parent As XmlNode, name As String, ns As String) As XmlElement
-        For Each node As XmlNode In parent.ChildNodes
-            If TypeOf node Is XmlElement AndAlso node.LocalName = name AndAlso node.NamespaceURI = ns Then
-                Return DirectCast(node, XmlElement)
-            End If
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>The text of a child element, or "" when it is absent (a Nothing string).</summary>
-    Public Function Text(parent As XmlNode, name As String, ns As String) As String
-        Dim e = Child(parent, name, ns)
-        Return If(e Is Nothing, "", e.InnerText)
-    End Function
-
-    ''' <summary>
-    ''' Builds an envelope whose body is [operation]Response holding [operation]Result; write
-    ''' fills the result element.
-    ''' </summary>
-    Public Function Envelope(operation As String, ns As String, write As Action(Of XmlWriter)) As String
-        Return Build(Sub(w)
-                         w.WriteStartElement(operation & "Response", ns)
-                         w.WriteStartElement(operation & "Result", ns)
-                         write(w)
-                         w.WriteEndElement()
-                         w.WriteEndElement()
-                     End Sub)
-    End Function
-
-    Private Function Fault(code As String, message As String) As String
-        Return Build(Sub(w)
-                         w.WriteStartElement("soap", "Fault", SoapNs)
-                         w.WriteElementString("faultcode", code)
-                         w.WriteElementString("faultstring", message)
-                         w.WriteEndElement()
-                     End Sub)
-    End Function
-
-    Private Function Build(writeBody As Action(Of XmlWriter)) As String
-        Dim sb As New StringBuilder()
-        Using w = XmlWriter.Create(New StringWriterUtf8(sb), New XmlWriterSettings With {.Encoding = New UTF8Encoding(False)})
-            w.WriteStartDocument()
-            w.WriteStartElement("soap", "Envelope", SoapNs)
-            w.WriteAttributeString("xmlns", "xsi", Nothing, "http://www.w3.org/2001/XMLSchema-instance")
-            w.WriteAttributeString("xmlns", "xsd", Nothing, "http://www.w3.org/2001/XMLSchema")
-            w.WriteStartElement("soap", "Body", SoapNs)
-            writeBody(w)
-            w.WriteEndElement()
-            w.WriteEndElement()
-            w.WriteEndDocument()
-        End Using
-        Return sb.ToString()
-    End Function
-
-    ''' <summary>A StringWriter that makes the XML declaration say utf-8 (the bytes sent).</summary>
-    Private Class StringWriterUtf8
-        Inherits StringWriter
-        Public Sub New(sb As StringBuilder)
-            MyBase.New(sb)
-        End Sub
-        Public Overrides ReadOnly Property Encoding As Encoding
-            Get
-                Return Encoding.UTF8
-            End Get
-        End Property
-    End Class
 End Module

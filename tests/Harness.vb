@@ -99,6 +99,9 @@ Public Module Harness
     ''' </summary>
     Public Function TextOf(ByVal aControl As Control) As String
         TextOf = aControl.Text
+        ' Mono's MessageBox draws its message itself; it is kept in a field.
+        Dim Message As Reflection.FieldInfo = aControl.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If Not IsNothing(Message) Then TextOf &= " | " & Message.GetValue(aControl)
         For Each Child As Control In aControl.Controls
             TextOf &= " | " & TextOf(Child)
         Next
@@ -137,6 +140,8 @@ Public Module Harness
         If Not IsNothing(Services) AndAlso Not Services.HasExited Then Exit Sub
         Services = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(MailFolder, "..", "Services.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Services.StandardOutput.ReadLine()
+        ' It holds the runner's standard error: left running, it would keep a pipe like CI's tee open.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() StopServices()
     End Sub
 
     Public Sub StopServices()

@@ -145,7 +145,7 @@ Public Module Harness
 
     Public Sub StartServices()
         If Not IsNothing(Services) AndAlso Not Services.HasExited Then Exit Sub
-        Services = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(MailFolder, "..", "Services.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Services = Process.Start(New ProcessStartInfo("mono", """" & Path.GetFullPath(Path.Combine(MailFolder, "..", "Services.exe")) & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Services.StandardOutput.ReadLine()
         ' It holds the runner's standard error: left running, it would keep a pipe like CI's tee open.
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() StopServices()

@@ -510,7 +510,7 @@ Partial Public Class FormMain
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Try
             pimage = New Bitmap(Width, Height)
-            DrawToBitmap(pimage, New Rectangle(0, 0, Width, Height))
+            Graphics.FromImage(pimage).CopyFromScreen(Location, Point.Empty, Size)
             PD = New System.Drawing.Printing.PrintDocument
             PrintPreviewDialog1.Document = PD
             PrintDialog1.Document = PD

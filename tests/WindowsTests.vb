@@ -65,13 +65,14 @@ Public Class WindowsTests
                 Paper.Clear(Color.White)
                 GetType(Fibonacci.FormMain).GetMethod("PD_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {Main.PrintPreviewDialog1.Document, New PrintPageEventArgs(Paper, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), New PageSettings)})
             End Using
-            Dim Inked As Integer = 0
-            For X As Integer = 0 To Page.Width - 1 Step 5
-                For Y As Integer = 0 To Page.Height - 1 Step 5
-                    If Page.GetPixel(X, Y).ToArgb <> Color.White.ToArgb Then Inked += 1
+            ' The chart's red retracement is on the page.
+            Dim Red As Integer = 0
+            For X As Integer = 0 To Page.Width - 1
+                For Y As Integer = 0 To Page.Height - 1
+                    If Page.GetPixel(X, Y).R > 180 And Page.GetPixel(X, Y).G < 100 And Page.GetPixel(X, Y).B < 100 Then Red += 1
                 Next
             Next
-            Assert.True(Inked > 5000, "page nearly blank: " & Inked)
+            Assert.True(Red > 20, "no chart on the page: " & Red)
         Finally
             Main.Close()
         End Try

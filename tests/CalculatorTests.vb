@@ -42,7 +42,7 @@ Public Class CalculatorTests
     ''' Under a decimal comma the level Tags still read as fractions, and dates keep their format.
     ''' </summary>
     <Fact>
-    Public Sub DownLegUnderADecimalCommaAndEmptyPrices()
+    Public Sub DownLegUnderADecimalCommaAndEmptyOrWrongPrices()
         NewDatabase()
         Seen.Clear()
         Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
@@ -59,10 +59,13 @@ Public Class CalculatorTests
             Assert.StartsWith("No Tickers to Calculate", Seen(1))
 
             Main.txtStartPrice.Text = "150"
+            Main.txtEndPrice.Text = "abc"
+            Answering(Sub() Main.btnCalculate.PerformClick())
+            Assert.StartsWith("Check the Start and End Prices", Seen(2))
             Main.txtEndPrice.Text = "100"
             Answering(Sub() Main.btnCalculate.PerformClick())
             Assert.Equal("111.80 119.10 125.00 130.90 139.30", Retracements(Main))
-            Assert.Equal(2, Seen.Count)
+            Assert.Equal(3, Seen.Count)
         Finally
             Main.Close()
             Threading.Thread.CurrentThread.CurrentCulture = Culture

@@ -23,4 +23,17 @@ Public Class StartTests
             Main.Close()
         End Try
     End Sub
+    <Fact>
+    Public Sub WithoutItsDatabaseLoadReportsTheFailure()
+        AppDomain.CurrentDomain.SetData("DataDirectory", Path.GetTempPath & Guid.NewGuid.ToString("N"))
+        Seen.Clear()
+        Dim Main As Fibonacci.FormMain = Nothing
+        Answering(Sub() Main = Start(), Sub(aForm) ClickButton(aForm, "OK"))
+        Try
+            Assert.Contains("formMain Load", Assert.Single(Seen))
+            Assert.Equal(0, Fibonacci.ProdStatus.StatusInfo.DaysLeft)
+        Finally
+            Answering(Sub() Main.Close(), Sub(aForm) ClickButton(aForm, "OK"))
+        End Try
+    End Sub
 End Class

@@ -428,6 +428,7 @@ Partial Public Class FormMain
             ReportError("formMain Load line: " & Erl() & " ", ex)
         End Try
     End Sub
+
     ''' <summary>
     ''' Reads this installation's SysSetup row into ProdStatus, creating it with a new product ID
     ''' on the first start, and the serial number of the system's disk volume.

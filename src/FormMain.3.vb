@@ -517,7 +517,11 @@ Partial Public Class FormMain
             PrintDialog1.Document = PD
             ' The preview's Close returns Cancel, never OK, so the print dialog follows it anyway.
             PrintPreviewDialog1.ShowDialog(Me)
-            If PrintDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then PD.Print()
+            If PrintDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
+                ' Mono's preview leaves its own controller in PD, which would print into a preview again.
+                PD.PrintController = New System.Drawing.Printing.StandardPrintController
+                PD.Print()
+            End If
         Catch ex As Exception
             ReportError("FormMain PrintToolStripMenuItem_Click line: " & Erl() & " ", ex)
         End Try

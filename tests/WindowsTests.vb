@@ -41,7 +41,7 @@ Public Class WindowsTests
     End Sub
 
     <Fact>
-    Public Sub PrintPreviewsThePageOfTheCalculator()
+    Public Sub PrintPreviewsThePageOfTheCalculatorThenSendsItToThePrinter()
         NewDatabase()
         Dim Main As Fibonacci.FormMain = Start()
         Try
@@ -51,14 +51,22 @@ Public Class WindowsTests
             Main.txtEndPrice.Text = "150"
             Answering(Sub() Main.btnCalculate.PerformClick())
             Seen.Clear()
+            ' The print dialog is answered OK, and so is the error dialog where no printer is installed.
             ' Mono loses the preview's Close while it is drawing; it is closed again after its message.
+            Dim Previews As New List(Of Boolean)
             Answering(Sub() Main.PrintToolStripMenuItem.PerformClick(), Sub(aForm)
-                                                                           aForm.Close()
-                                                                           Main.PrintPreviewDialog1.Close()
+                                                                           If TextOf(aForm).StartsWith("Print | Printer") Then
+                                                                               AddHandler Main.PrintPreviewDialog1.Document.BeginPrint, Sub(Doc, Args) Previews.Add(Doc.PrintController.IsPreview)
+                                                                               ClickButton(aForm, "OK")
+                                                                           ElseIf TypeOf aForm Is Fibonacci.DialogError Then
+                                                                               ClickButton(aForm, "OK")
+                                                                           Else
+                                                                               aForm.Close()
+                                                                               Main.PrintPreviewDialog1.Close()
+                                                                           End If
                                                                        End Sub)
             Assert.Contains(Seen, Function(Text) Text.Contains("| Page |"))
-            Assert.Contains(Seen, Function(Text) Text.StartsWith("Print | Printer"))
-            Assert.DoesNotContain(Seen, Function(Text) Text.Contains("FormMain"))
+            Assert.False(Previews.Single, "OK printed into a preview")
             ' With no printer neither Mono nor .NET draws a page, so PD's PrintPage is raised by hand.
             Dim Page As New Bitmap(850, 1100)
             Using Paper As Graphics = Graphics.FromImage(Page)

@@ -61,6 +61,12 @@ Public Class TransmissionForm
         Try
             If Not IsNothing(e.Error) Then Throw e.Error
             ProdStatus.StatusInfo.DaysLeft = CInt(e.CurrentUser.DaysLeft)
+            If Not IsNothing(e.CurrentUser.Sites) Then
+                Sites.Clear()
+                For Each Row As System.Data.DataRow In e.CurrentUser.Sites.Tables(0).Rows
+                    Sites.Add(New aSite With {.SiteURL = Row("SiteURL")})
+                Next
+            End If
             MessageBox.Show(e.CurrentUser.Msg, "Usage Days", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             ReportError("TransmissionForm GetSitesCompleted line: " & Erl() & " ", ex)

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The usage days: About, its Refresh and Recharge, Calculate's recheck and Upgrade, against the
-''' services' stand-in, which always refuses days.
+''' The usage days: About, its Refresh (with the sites it brings) and Recharge, Calculate's recheck
+''' and Upgrade, against the services' stand-in, which always refuses days.
 ''' </summary>
 Public Class LicenceTests
     Private Function Refused() As Boolean
@@ -32,6 +32,35 @@ Public Class LicenceTests
             Assert.True(Refused)
             Assert.Equal(0, Fibonacci.ProdStatus.StatusInfo.DaysLeft)
             Assert.Equal("0", About.lblDays.Text)
+        Finally
+            Main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RefreshHandsTheServicesSitesToTheSecondTabInTurn()
+        StartServices()
+        NewDatabase()
+        Dim Main As Fibonacci.FormMain = Start()
+        Dim About As Fibonacci.About = Fibonacci.My.MyProject.Forms.About
+        Dim Config As New Xml.XmlDocument
+        Config.Load(IO.Path.Combine(MailFolder, "..", "Services.exe.config"))
+        Dim SiteNumber As Reflection.FieldInfo = GetType(Fibonacci.FormMain).GetField("curSiteNumber", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            Main.TSAbout.PerformClick()
+            Answering(Sub()
+                          About.btnRefresh.PerformClick()
+                          Assert.True(WaitFor(Function() About.Visible))
+                      End Sub)
+            About.Close()
+            Seen.Clear()
+            ' Mono's WebBrowser has no engine, so the address handed to its Navigate is read back.
+            For Each Address As String In Config.SelectSingleNode("//add[@key='Sites']/@value").Value.Split(" "c)
+                Answering(Sub() Main.TabControl1.SelectedTab = Main.TabPage2)
+                Assert.Equal(Address, Fibonacci.Module1.Sites(CInt(SiteNumber.GetValue(Main))).SiteURL)
+                Answering(Sub() Main.TabControl1.SelectedTab = Main.TabPage1)
+            Next
+            Assert.Empty(Seen)
         Finally
             Main.Close()
         End Try

@@ -2,7 +2,8 @@
 ''' Stand-in for the vendor's web services: the licence service FB3007 and its EmailService.
 ''' One HttpListener on 127.0.0.1 (port: the Port setting) answers the SOAP 1.1 requests of the
 ''' program's proxies, dispatching on the operation in the request's body. The licence service
-''' always refuses: GetSites and UpgradeUser grant no days. SendEmail writes each message into the
+''' always refuses: GetSites and UpgradeUser grant no days; GetSites also sends the Sites setting's
+''' addresses as a DataSet, one row each. SendEmail writes each message into the
 ''' mail folder beside Services.exe, one file a message. Anything else is answered with a Fault.
 ''' </summary>
 Module Program
@@ -33,6 +34,7 @@ Module Program
                 Case "GetSites", "UpgradeUser"
                     Result = Element("HDSN", Ns, Value(Operation, "HDSN")) & Element("PID", Ns, Value(Operation, "PID")) & _
                              Element("DaysLeft", Ns, "0") & Element("Msg", Ns, "No usage days are available for this product ID.")
+                    If Operation.LocalName = "GetSites" Then Result &= SitesElement(Ns)
                 Case "SendEmail"
                     Deliver(Operation, Context.Request.RemoteEndPoint.Address.ToString)
                     Result = "Your message has been sent."
@@ -61,6 +63,26 @@ Module Program
         Count += 1
         IO.File.WriteAllText(IO.Path.Combine(MailFolder, Now.ToString("yyyyMMdd-HHmmss-fff-") & Count & ".eml"), Message & vbCrLf & Value(Info, "Body"))
     End Sub
+
+    ''' <summary>
+    ''' The Sites element as .NET serialises a DataSet into SOAP: its schema, then its rows as a diffgram.
+    ''' </summary>
+    Function SitesElement(ByVal Ns As String) As String
+        Dim Table As New DataTable("Sites")
+        Table.Columns.Add("SiteURL")
+        For Each Address As String In ConfigurationManager.AppSettings("Sites").Split(" "c)
+            Table.Rows.Add(Address)
+        Next
+        Dim Data As New DataSet
+        Data.Tables.Add(Table)
+        Dim Text As New IO.StringWriter
+        Using Writer As XmlWriter = XmlWriter.Create(Text, New XmlWriterSettings With {.ConformanceLevel = ConformanceLevel.Fragment})
+            Writer.WriteStartElement("Sites", Ns)
+            CType(Data, Serialization.IXmlSerializable).WriteXml(Writer)
+            Writer.WriteEndElement()
+        End Using
+        Return Text.ToString
+    End Function
 
     Function Value(ByVal Parent As XmlElement, ByVal Name As String) As String
         Dim Node As XmlNode = Parent.SelectSingleNode("*[local-name()='" & Name & "']")

@@ -33,7 +33,8 @@ Module Module1
             moderr.ModuleName = ModuleName + " "
             moderr.ShowDialog()
         Catch ex As Exception
-            ReportError("Module1 ReportError  line: " + CStr(Erl()) + " ", ex)
+            ' The dialog itself failed and would fail again: the failure goes to standard error.
+            Console.Error.WriteLine("Module1 ReportError  line: " + CStr(Erl()) + " " + ModuleName + " " + TypeName(ex))
         End Try
     End Sub
     Function Num(ByVal Value As String) As String

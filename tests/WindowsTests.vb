@@ -18,10 +18,31 @@ Public Class WindowsTests
                 Assert.Contains("Cannot find the specified file", Seen(0))
                 Assert.Empty(Application.OpenForms.OfType(Of Fibonacci.DialogError))
             Next
+            ' A dialog that can't be shown is reported once on standard error, not shown again.
+            Dim Output As New IO.StringWriter, Standard As IO.TextWriter = Console.Error
+            Console.SetError(Output)
+            Try
+                Answering(Sub() Fibonacci.Module1.ReportError("WindowsTests", New UnshownError))
+            Finally
+                Console.SetError(Standard)
+            End Try
+            Assert.Equal(1, Split(Output.ToString, "Module1 ReportError").Length - 1)
         Finally
             Main.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' An error whose message can't be had (its resource is missing), so DialogError's Load fails.
+    ''' </summary>
+    Private Class UnshownError
+        Inherits Exception
+        Public Overrides ReadOnly Property Message As String
+            Get
+                Throw New UnshownError
+            End Get
+        End Property
+    End Class
 
     <Fact>
     Public Sub SwitchingToTheSecondTabAndBackKeepsTheTabLeft()

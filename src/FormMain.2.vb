@@ -115,8 +115,9 @@ Partial Public Class FormMain
                     Retracement = Num(txtActual.Text)
                     ' e.g. start 150, end 100, actual 120 gives (120 - 100) / 50 = 0.4. Rounding
                     ' to 3 places means a typed price highlights a level only when the ratio
-                    ' matches that label's Tag exactly.
-                    curTicker.RetracementPercentage = Math.Round(((Retracement - EndPrice) / UpLeg), 3)
+                    ' matches that label's Tag exactly. Equal start and end prices leave no leg to
+                    ' divide by, and the stored percentage stays.
+                    If UpLeg <> 0 Then curTicker.RetracementPercentage = Math.Round(((Retracement - EndPrice) / UpLeg), 3)
                 Else
                     Retracement = Num(EndPrice + UpLeg * curTicker.RetracementPercentage)
                     txtActual.Text = Retracement

@@ -24,6 +24,7 @@ Public NotInheritable Class About
         Dim r As Rectangle = New Rectangle(0, 0, Width - 1, Height - 1)
         Dim b As New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.GhostWhite, Color.DodgerBlue, System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal)
         e.Graphics.FillRectangle(b, r)
+        b.Dispose()
 
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

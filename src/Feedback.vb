@@ -38,6 +38,8 @@ Public Class Feedback
         Dim g As Graphics = Me.CreateGraphics
         g.FillRectangle(brush, _
             New RectangleF(0, 0, Me.Width, Me.Height))
+        g.Dispose()
+        brush.Dispose()
     End Sub
 
     Private Sub Feedback_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint

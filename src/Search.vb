@@ -4,7 +4,7 @@ Public Class Search
     Private Sub Search_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             txtHTML = "<center>" & vbNewLine
-            txtHTML = "<form method='get' action='http://www.google.com/custom' target='_top'>" & vbNewLine
+            txtHTML = txtHTML & "<form method='get' action='http://www.google.com/custom' target='_top'>" & vbNewLine
             txtHTML = txtHTML & "<table bgcolor='#ffffff'><tr><td nowrap='nowrap' valign='top' align='left' height='32'><a href='http://www.google.com/'><img src='http://www.google.com/logos/Logo_25wht.gif' border='0' alt='Google' align='middle'></img></a><br/>"
             ' The user's text is HTML-encoded so that quotes or angle brackets in it cannot end
             ' the value attribute or add markup.

@@ -87,24 +87,19 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub SetChart2()
-        Dim projectedValue As Double
         Try
             ln3.DataSource = New Double() {Retracement, Projection}
             ln3.AbscissaData = New Double() {4, 5}
-            ln3.Pen.Width = 3
             ln3.Pen.Width = ln1.Pen.Width
             ln3.Pen.DashStyle = Drawing2D.DashStyle.Dash
             ' Green when the projection rises from the retracement. An equal price falls to red.
             If Retracement < Projection Then
                 ln3.Color = Color.LightGreen
                 Surface.Add(ln3)
-                projectedValue = Projection
             Else
                 ln3.Color = Color.Red
                 Surface.Add(ln3)
-                projectedValue = Projection
             End If
-            Surface.YAxis2 = New NPlot.Axis
             ' The right axis takes the left axis so both sides show the same price scale.
             Surface.YAxis2 = Surface.YAxis1
             ' Redraws once, after all three lines are on the surface.

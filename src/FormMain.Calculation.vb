@@ -487,7 +487,7 @@ Partial Public Class FormMain
     ''' <summary>
     ''' Each item's text is its number of decimal places. What is shown is calculated again.
     ''' </summary>
-    Private Sub TSDecimal2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSDecimal2.Click, TSDecimal3.Click, TSDecimal4.Click, TSDecimal5.Click
+    Private Sub TSDecimal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSDecimal2.Click, TSDecimal3.Click, TSDecimal4.Click, TSDecimal5.Click
         Try
             Setting.DecimalPlaces = sender.Text
             CheckSettings()

@@ -136,13 +136,13 @@ Public Module Harness
         GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(aControl, {New MouseEventArgs(Button, 1, 2, 2, 0)})
     End Sub
 
-    ''' <summary>
-    ''' The stand-in for the vendor's services, started once and left running.
-    ''' </summary>
     Public Function MailFolder() As String
         Return Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "stubs", "Services", "bin", "Debug", "mail"))
     End Function
 
+    ''' <summary>
+    ''' The stand-in for the vendor's services, started once and left running.
+    ''' </summary>
     Public Sub StartServices()
         If Not IsNothing(Services) AndAlso Not Services.HasExited Then Exit Sub
         Services = Process.Start(New ProcessStartInfo("mono", """" & Path.GetFullPath(Path.Combine(MailFolder, "..", "Services.exe")) & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
